@@ -23,7 +23,7 @@ Module FileIO
             Case "GetFiles"
                 maps = dir.GetFiles("*.s2ma")
                 For Each file In maps
-                    cmb.Items.Add(file)
+                    cmb.Items.Add(file.Name)
                 Next
 
             Case "GetDirectories"
@@ -34,11 +34,11 @@ Module FileIO
                 End If
 
                 For Each directory In versions
-                    cmb.Items.Add(directory)
+                    cmb.Items.Add(directory.Name)
                     If folder = maps_folder Then
-                        If Not FileExists(ai_folder & cmb.GetItemText(directory) & "\Base.SC2Data") Then
-                            MsgBox("Bad format\missing for AI: " & cmb.GetItemText(directory) & "." & vbCrLf & "Should be: \AI\" & cmb.GetItemText(directory) & "\Base.SC2Data")
-                            cmb.Items.Remove(directory)
+                        If Not FileExists(ai_folder & directory.Name & "\Base.SC2Data") Then
+                            MsgBox("Bad format\missing for AI: " & directory.Name & "." & vbCrLf & "Should be: \AI\" & directory.Name & "\Base.SC2Data")
+                            cmb.Items.Remove(directory.Name)
                         End If
                     End If
                 Next

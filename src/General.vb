@@ -9,10 +9,11 @@ Imports MpqLib
         'general variables
 
         'Public params, vars
-        Public Server_IP As String = "209.85.227.99"
-        Public FTP_IP As String = "ftp://ftp.mapshare.example/www/"
-
         Public ConfigIni As New IniFile(App_Path() & "settings.ini")
+
+        Public Server_IP As String = ConfigIni.GetString("Server", "Server_IP", "209.85.227.99")
+        Public FTP_IP As String = ConfigIni.GetString("Server", "FTP_IP", "ftp://ftp.mapshare.example/www/")
+        Public Web_URL As String = ConfigIni.GetString("Server", "Web_URL", "http://hub.example/")
 
         'Param(s) to use -nobink -novoice ... and their withdrawal
         Public args As String = " --"

@@ -85,7 +85,7 @@ Public Class Main
 
         Dim reader As BinaryReader
         Dim bytes As Byte()
-        Dim mapFileInfo As New FileInfo("Cache\MapInfo")
+        Dim mapFileInfo As New FileInfo(IO.Path.Combine("Cache", "MapInfo"))
         Dim fs As FileStream
         Dim numBytes As Long = mapFileInfo.Length
         fs = New FileStream("Cache\MapInfo", FileMode.Open, FileAccess.Read)
@@ -142,15 +142,15 @@ Public Class Main
         '====Write minimap to avoid lazylaunch removing it.===
         System.IO.File.Copy("Cache\loading.dds", "Cache\" & minimap_name)
         MPQWrite(maps_folder & "\" & cmb_maps.Text, "Assets\Textures\" & minimap_name, "Cache\" & minimap_name)
-        System.IO.File.Delete("Cache\" & minimap_name)
+        System.IO.File.Delete(IO.Path.Combine("Cache", minimap_name))
 
         '====Launching SC2====
-        Shell("lazylaunch2.exe " & Chr(34) & maps_folder & cmb_maps.Text & Chr(34) & args, AppWinStyle.MinimizedFocus)
+        Shell(Chr(34) & App_Path() & "lazylaunch2.exe" & Chr(34) & " " & Chr(34) & maps_folder & cmb_maps.Text & Chr(34) & args, AppWinStyle.MinimizedFocus)
 
         '====Sending MAC address to server====
         Try
             Dim webClient As New System.Net.WebClient
-            webClient.DownloadString("http://hub.example/ladder/?inject=ladders&name=" & My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Blizzard Entertainment\StarCraft II", "Ladder", Nothing) & "&maps=" & txtbox_mapname.Text & "&race=" & ComboBox6.Text & "&diff=" & cmb_diff.Text & "&mac=" & mac)
+            webClient.DownloadString(Web_URL & "ladder/?inject=ladders&name=" & My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Blizzard Entertainment\StarCraft II", "Ladder", Nothing) & "&maps=" & txtbox_mapname.Text & "&race=" & ComboBox6.Text & "&diff=" & cmb_diff.Text & "&mac=" & mac)
         Catch ex As Exception
 
         End Try
@@ -184,7 +184,7 @@ Public Class Main
         If cmb_maps.Text <> Nothing AndAlso cmb_maps.Text <> "Download map from Server" AndAlso FileExists(maps_folder & "\" & cmb_maps.Text) Then
             MPQRead(maps_folder & "\" & cmb_maps.Text, "Minimap.tga", "Cache\Minimap.tga")
             If FileExists("Cache\Minimap.tga") Then
-                Dim outputfile As String = "Cache\Minimap.jpg"
+                Dim outputfile As String = IO.Path.Combine("Cache", "Minimap.jpg")
                 Dim img As System.Drawing.Image = Nothing
                 Dim file_upload As New OpenFileDialog
                 PicView.Image.Dispose()
@@ -204,8 +204,8 @@ Public Class Main
             MPQRead(maps_folder & "\" & cmb_maps.Text, cmb_force.Text & ".SC2Data\LocalizedData\GameStrings.txt", "Cache\GameStrings.txt")
             If FileExists("Cache\GameStrings.txt") Then
                 Dim string2 As String = My.Computer.FileSystem.ReadAllText("Cache\GameStrings.txt")
-                If File.Exists("Cache\GameStrings.txt") Then
-                    File.Delete("Cache\GameStrings.txt")
+                If File.Exists(IO.Path.Combine("Cache", "GameStrings.txt")) Then
+                    File.Delete(IO.Path.Combine("Cache", "GameStrings.txt"))
                 End If
 
                 txtbox_mapname.Text = Between(string2, "DocInfo/Name=", vbCrLf, False)
@@ -214,7 +214,7 @@ Public Class Main
                     stars.Visible = True
                     Try
                         Dim webClient As New System.Net.WebClient
-                        HTML = webClient.DownloadString("http://hub.example/launcher/?action=get&maps=" & txtbox_mapname.Text & "&note=0")
+                        HTML = webClient.DownloadString(Web_URL & "launcher/?action=get&maps=" & txtbox_mapname.Text & "&note=0")
                     Catch ex As Exception
                         MsgBox("Host unreachable, connection to server has been disabled.")
                         chk_internet.Checked = False
@@ -251,7 +251,7 @@ Public Class Main
                 ' Read bytes from Cache\MapInfo.
                 Dim reader As BinaryReader
                 Dim bytes As Byte()
-                Dim mapFileInfo As New FileInfo("Cache\MapInfo")
+                Dim mapFileInfo As New FileInfo(IO.Path.Combine("Cache", "MapInfo"))
                 Dim fs As FileStream
                 Dim numBytes As Long = mapFileInfo.Length
                 fs = New FileStream("Cache\MapInfo", FileMode.Open, FileAccess.Read)
@@ -443,7 +443,7 @@ Public Class Main
         OpenFileDialog1.AddExtension = True
         OpenFileDialog1.ShowDialog()
         If Len(OpenFileDialog1.FileName) > Nothing Then
-            Shell("lazylaunch2.exe" & " -r " & Chr(34) & OpenFileDialog1.FileName & Chr(34) & args, AppWinStyle.MinimizedFocus)
+            Shell(Chr(34) & App_Path() & "lazylaunch2.exe" & Chr(34) & " -r " & Chr(34) & OpenFileDialog1.FileName & Chr(34) & args, AppWinStyle.MinimizedFocus)
         End If
     End Sub
 #End Region
@@ -452,7 +452,7 @@ Public Class Main
     Private Sub commited(sender As Object, e As EventArgs) Handles img_star_10.Click, img_star_20.Click, img_star_30.Click, img_star_40.Click, img_star_50.Click
         Try
             Dim webClient As New System.Net.WebClient
-            HTML = webClient.DownloadString("http://hub.example/launcher/?action=insert&maps=" & txtbox_mapname.Text & "&note=" & sender.name)
+            HTML = webClient.DownloadString(Web_URL & "launcher/?action=insert&maps=" & txtbox_mapname.Text & "&note=" & sender.name)
             MsgBox("Your vote has been counted.")
         Catch ex As Exception
 
