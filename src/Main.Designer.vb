@@ -915,6 +915,7 @@ Partial Class Main
         Me.btn_upload.BackColor = System.Drawing.SystemColors.ButtonFace
         Me.btn_upload.BackgroundImage = My.Resources.Resources.button
         Me.btn_upload.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btn_upload.Enabled = False
         Me.btn_upload.FlatAppearance.BorderSize = 0
         Me.btn_upload.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.btn_upload.ForeColor = System.Drawing.Color.Black

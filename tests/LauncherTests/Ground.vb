@@ -10,7 +10,9 @@ Public MustInherit Class Ground
     Public Shared ReadOnly Game As String = Root & "game/"
     'The program's folder, named here before General reads settings.ini
     Public Shared ReadOnly Bin As String = AppDomain.CurrentDomain.BaseDirectory
-    Public Const Servers As String = "[Server]" & vbCrLf & "Server_IP=127.0.0.1" & vbCrLf & "FTP_IP=ftp://127.0.0.1:2121/www/" & vbCrLf & "Web_URL=http://127.0.0.1:8641/" & vbCrLf
+    'The stand-in servers of stubs/servers, and the folder they keep their files in
+    Public Shared ReadOnly Served As String = Root & "servers/"
+    Public Const ServerSettings As String = "[Server]" & vbCrLf & "Server_IP=127.0.0.1" & vbCrLf & "FTP_IP=ftp://127.0.0.1:2121/www/" & vbCrLf & "Web_URL=http://127.0.0.1:8641/" & vbCrLf
     Public Const Offline As String = "[Options]" & vbCrLf & "Internet=0" & vbCrLf
 
     'What the modal boxes said, in turn
@@ -25,7 +27,7 @@ Public MustInherit Class Ground
         If Directory.Exists(Game) Then Directory.Delete(Game, True)
         GameInstall.Lay(Game)
         Ladder = "Tester"
-        Settings = Servers & Offline
+        Settings = ServerSettings & Offline
         If Directory.Exists("Cache") Then Directory.Delete("Cache", True)
         File.Delete("lazylaunch2.log")
         General.args = " --"
@@ -74,9 +76,14 @@ Public MustInherit Class Ground
         If TypeOf control Is Button Then
             DirectCast(control, Button).PerformClick()
         Else
-            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+            Raise(control, "OnClick", EventArgs.Empty)
         End If
         Application.DoEvents()
+    End Sub
+
+    'Raises a control's event through its On... method, as the pointer does
+    Protected Shared Sub Raise(ByVal control As Control, ByVal raiser As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(raiser, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {e})
     End Sub
 
     Private Sub Answerer_Tick() Handles Answerer.Tick
