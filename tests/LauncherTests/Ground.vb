@@ -47,10 +47,7 @@ Public MustInherit Class Ground
         End Set
     End Property
 
-    Protected Property Settings As String
-        Get
-            Return File.ReadAllText(Bin & "settings.ini")
-        End Get
+    Protected WriteOnly Property Settings As String
         Set(ByVal value As String)
             File.WriteAllText(Bin & "settings.ini", value)
         End Set
@@ -98,7 +95,7 @@ Public MustInherit Class Ground
                 Continue For
             End If
             Dim reply() As String = Replies.Dequeue().Split("|"c)
-            For Each field As Control In Descendants(box)
+            For Each field As Control In If(reply.Length > 1, Descendants(box), {})
                 If TypeOf field Is TextBox OrElse TypeOf field Is ComboBox Then field.Text = reply(0)
                 If TypeOf field Is ListBox Then DirectCast(field, ListBox).SelectedItem = reply(0)
             Next
