@@ -12,7 +12,7 @@ Public MustInherit Class Ground
     Public Shared ReadOnly Bin As String = AppDomain.CurrentDomain.BaseDirectory
     'The stand-in servers of stubs/servers, and the folder they keep their files in
     Public Shared ReadOnly Served As String = Root & "servers/"
-    Public Const ServerSettings As String = "[Server]" & vbCrLf & "Server_IP=127.0.0.1" & vbCrLf & "FTP_IP=ftp://127.0.0.1:2121/www/" & vbCrLf & "Web_URL=http://127.0.0.1:8641/" & vbCrLf
+    Public Shared ReadOnly ServerSettings As String = File.ReadAllText(Bin & "servers.ini")
     Public Const Offline As String = "[Options]" & vbCrLf & "Internet=0" & vbCrLf
 
     'What the modal boxes said, in turn
