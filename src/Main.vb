@@ -194,6 +194,7 @@ Public Class Main
                 If IO.File.Exists(outputfile) Then IO.File.Delete(outputfile)
                 image_magick.Write(outputfile)
                 Magick.Term()
+                File.Delete(IO.Path.Combine("Cache", "Minimap.tga"))
                 img = System.Drawing.Image.FromFile(outputfile)
                 PicView.Image = img
             Else

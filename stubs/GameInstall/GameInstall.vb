@@ -26,12 +26,13 @@ Public Module GameInstall
         MakeMap(root & "maps/Four Winds.s2ma", "Four Winds", "Jane Mapper", 4, "Orange")
         MakeMap(root & "maps/Sunken Isles.s2ma", "Sunken Isles", "Isle Crafter", 3, "Blue")
         MakeMap(root & "maps/Unnamed.s2ma", Nothing, Nothing, 2, "Gray")
+        MakeMap(root & "maps/Open Plains.s2ma", "Open Plains", "Plain Builder", 5, Nothing)
 
         Microsoft.Win32.Registry.SetValue(GameKey, "InstallPath", root)
     End Sub
 
-    'A map holds its MapInfo, minimap texture name and player records, a Minimap.tga and, where a
-    'name is given, the enUS GameStrings.txt with its DocInfo lines.
+    'A map holds its MapInfo, minimap texture name and player records, where a colour is given a
+    'Minimap.tga and, where a name is given, the enUS GameStrings.txt with its DocInfo lines.
     Private Sub MakeMap(ByVal map As String, ByVal name As String, ByVal author As String, ByVal players As Integer, ByVal color As String)
         Dim work As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(work)
@@ -57,13 +58,15 @@ Public Module GameInstall
         archive.ImportFile("MapInfo", work & "/MapInfo")
 
         'Minimap.tga: an uncompressed 64 x 64 true-colour TGA in one colour
-        Dim tone As Drawing.Color = Drawing.Color.FromName(color)
-        Dim tga As New List(Of Byte)({0, 0, 2, 0, 0, 0, 0, 0, 0, 0, 0, 0, 64, 0, 64, 0, 24, 0})
-        For pixel As Integer = 1 To 64 * 64
-            tga.AddRange({tone.B, tone.G, tone.R})
-        Next
-        File.WriteAllBytes(work & "/Minimap.tga", tga.ToArray())
-        archive.ImportFile("Minimap.tga", work & "/Minimap.tga")
+        If color IsNot Nothing Then
+            Dim tone As Drawing.Color = Drawing.Color.FromName(color)
+            Dim tga As New List(Of Byte)({0, 0, 2, 0, 0, 0, 0, 0, 0, 0, 0, 0, 64, 0, 64, 0, 24, 0})
+            For pixel As Integer = 1 To 64 * 64
+                tga.AddRange({tone.B, tone.G, tone.R})
+            Next
+            File.WriteAllBytes(work & "/Minimap.tga", tga.ToArray())
+            archive.ImportFile("Minimap.tga", work & "/Minimap.tga")
+        End If
 
         If name IsNot Nothing Then
             File.WriteAllText(work & "/GameStrings.txt", "DocInfo/Name=" & name & vbCrLf & "DocInfo/Author=" & author & vbCrLf & _

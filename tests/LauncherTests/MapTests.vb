@@ -16,6 +16,9 @@ Public Class MapTests
         Assert.Equal({True, True, True, True, False, False}, launcher.panel_type.Controls.Cast(Of Control)().Select(Function(row) row.Enabled))
         Assert.Equal({"Random", "Slot: 0", "Slot: 1", "Slot: 2", "Slot: 3"}, launcher.ComboBox18.Items.Cast(Of String)())
 
+        launcher.cmb_maps.SelectedItem = "Open Plains.s2ma"
+        Assert.Equal(My.Resources.MAPS_download.Size, launcher.PicView.Image.Size)
+
         launcher.cmb_maps.SelectedItem = "Twin Ridges.s2ma"
         Assert.Equal({True, False}, {launcher.img_blizzard_ico.Visible, launcher.img_nonblizz_ico.Visible})
         Assert.Equal({True, True, False, False, False, False}, launcher.panel_race.Controls.Cast(Of Control)().Select(Function(row) row.Enabled))

@@ -7,7 +7,7 @@ Public Class StartTests
         Directory.CreateDirectory(Game & "TriggerLibs")
         Dim launcher As Main = Open()
 
-        Assert.Equal({"Download map from Server", "Four Winds.s2ma", "Sunken Isles.s2ma", "Twin Ridges.s2ma", "Unnamed.s2ma"}, Listed(launcher.cmb_maps))
+        Assert.Equal({"Download map from Server", "Four Winds.s2ma", "Open Plains.s2ma", "Sunken Isles.s2ma", "Twin Ridges.s2ma", "Unnamed.s2ma"}, Listed(launcher.cmb_maps))
         Assert.Equal({"Easy", "Hard", "Medium"}, Listed(launcher.cmb_diff))
         Assert.Equal({"Base16117", "Base16223"}, Listed(launcher.cmb_version))
         Assert.True(File.Exists(Bin & "Cache/loading.dds"))
