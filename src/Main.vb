@@ -620,6 +620,10 @@ Public Class Main
 #End Region
 
     Private Sub txt_welcome_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles txt_welcome.LinkClicked
-        System.Diagnostics.Process.Start("http://portal.example/?mac=" & mac)
+        Try
+            System.Diagnostics.Process.Start("http://portal.example/?mac=" & mac)
+        Catch ex As System.ComponentModel.Win32Exception
+            System.Diagnostics.Process.Start("xdg-open", "http://portal.example/?mac=" & mac)
+        End Try
     End Sub
 End Class

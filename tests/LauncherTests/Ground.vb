@@ -80,7 +80,7 @@ Public MustInherit Class Ground
 
     'Raises a control's event through its On... method, as the pointer does
     Protected Shared Sub Raise(ByVal control As Control, ByVal raiser As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(raiser, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {e})
+        control.GetType().GetMethod(raiser, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {e})
     End Sub
 
     Private Sub Answerer_Tick() Handles Answerer.Tick

@@ -1,4 +1,4 @@
-'Jobs 1, 2, 3, 13 and 15: the start, the ladder name, the options kept, the folders chosen, About.
+'Jobs 1, 2, 3, 13, 15 and 16: the start, the ladder name, the options kept, the folders chosen, About, the portal link.
 Public Class StartTests
     Inherits Ground
 
@@ -98,5 +98,19 @@ Public Class StartTests
         Click(launcher.label_release)
         Assert.StartsWith("Contact: ", Said.Single())
         Assert.Contains("Thanks to :", Said.Single())
+    End Sub
+
+    <Fact>
+    Public Sub WelcomeLinkOpensThePortalPageForThisMachine()
+        File.Delete(Bin & "browser.log")
+        Dim launcher As Main = Open()
+        Raise(launcher.txt_welcome, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(launcher.txt_welcome.Links(0)))
+        Dim mac As String = Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces()(0).GetPhysicalAddress().ToString()
+        For wait As Integer = 1 To 100
+            If File.Exists(Bin & "browser.log") Then Exit For
+            Threading.Thread.Sleep(50)
+        Next
+        Assert.Equal({"http://portal.example/?mac=" & mac}, File.ReadAllLines(Bin & "browser.log"))
+        Assert.True(launcher.Visible)
     End Sub
 End Class
