@@ -103,6 +103,15 @@ Public MustInherit Class Ground
         Next
     End Sub
 
+    'The lines a stand-in (the game launcher, the browser) logged in the program's folder, once it has run
+    Protected Shared Function Logged(ByVal log As String) As String()
+        For wait As Integer = 1 To 100
+            If File.Exists(Bin & log) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Return File.ReadAllLines(Bin & log)
+    End Function
+
     Protected Shared Function Listed(ByVal list As ListControl) As IEnumerable(Of String)
         Dim items As IList = DirectCast(list, Object).Items
         Return items.Cast(Of String)().OrderBy(Function(name) name <> "Download map from Server").ThenBy(Function(name) name)

@@ -138,11 +138,7 @@ Public Class MapTests
 
     'The line the stand-in launcher logged, without its own name, once it has run
     Private Shared Function Launched() As String
-        For wait As Integer = 1 To 100
-            If File.Exists(Bin & "lazylaunch2.log") Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Dim line As String = File.ReadAllLines(Bin & "lazylaunch2.log").Single()
+        Dim line As String = Logged("lazylaunch2.log").Single()
         Return line.Substring(line.IndexOf("lazylaunch2.exe ") + "lazylaunch2.exe ".Length)
     End Function
 

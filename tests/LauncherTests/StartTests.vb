@@ -106,11 +106,7 @@ Public Class StartTests
         Dim launcher As Main = Open()
         Raise(launcher.txt_welcome, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(launcher.txt_welcome.Links(0)))
         Dim mac As String = Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces()(0).GetPhysicalAddress().ToString()
-        For wait As Integer = 1 To 100
-            If File.Exists(Bin & "browser.log") Then Exit For
-            Threading.Thread.Sleep(50)
-        Next
-        Assert.Equal({"http://portal.example/?mac=" & mac}, File.ReadAllLines(Bin & "browser.log"))
+        Assert.Equal({"http://portal.example/?mac=" & mac}, Logged("browser.log"))
         Assert.True(launcher.Visible)
     End Sub
 End Class
