@@ -12,6 +12,7 @@ Public Class Main
     Private minimap_name As String
     Private ReadOnly Slot As New ArrayList
     Private HTML, mac As String
+    Private settings_loaded As Boolean
 
     Public Sub Form1_Load() Handles MyBase.Load
         Me.Show() 'Fix random crash
@@ -37,6 +38,7 @@ Public Class Main
         If FileExists(App_Path() & "lazylaunch2.exe") = False Then
             MsgBox("Lazylaunch2.exe cannot be found!", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
             Me.Close()
+            Exit Sub
         Else
             btn_playreplay.Enabled = True
             If FolderExists(App_Path() & "Cache\") = False Then
@@ -62,6 +64,7 @@ Public Class Main
         AILoad()
         VersionsLoad()
         LoadSettings()
+        settings_loaded = True
 
         '=====Display message if Triggerlibs are present=====
         If FolderExists(main_folder & "\TriggerLibs") Then
@@ -518,7 +521,7 @@ Public Class Main
 
 #Region "Form1.Closing"
     Private Sub Form1_Closing(sender As Object, e As CancelEventArgs) Handles MyBase.Closing
-        SaveSettings()
+        If settings_loaded Then SaveSettings()
     End Sub
 #End Region
 

@@ -16,11 +16,13 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartWithoutLazyLaunchSaysSoAndCloses()
+        Settings = ServerSettings & Offline & "FPS=1" & vbCrLf
         File.Move(Bin & "lazylaunch2.exe", Bin & "lazylaunch2.away")
         Try
             Dim launcher As Main = Open()
             Assert.Equal("Lazylaunch2.exe cannot be found!", Said.First())
             Assert.False(launcher.Visible)
+            Assert.Contains("FPS=1", File.ReadAllLines(Bin & "settings.ini"))
         Finally
             File.Move(Bin & "lazylaunch2.away", Bin & "lazylaunch2.exe")
         End Try
