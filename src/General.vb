@@ -116,19 +116,19 @@ Imports MpqLib
                 Case "Slot: 1"
                     MyStart = 1
                 Case "Slot: 2"
-                    MyStart = 1
-                Case "Slot: 3"
                     MyStart = 2
-                Case "Slot: 4"
+                Case "Slot: 3"
                     MyStart = 3
-                Case "Slot: 5"
+                Case "Slot: 4"
                     MyStart = 4
-                Case "Slot: 6"
+                Case "Slot: 5"
                     MyStart = 5
+                Case "Slot: 6"
+                    MyStart = 6
                 Case Nothing
-                    MyStart = rnd.Next(1, 5)
+                    MyStart = rnd.Next(1, 6)
                 Case "Random"
-                    MyStart = rnd.Next(1, 5)
+                    MyStart = rnd.Next(1, 6)
             End Select
         End Function
 
