@@ -74,16 +74,16 @@ Module FileIO
     'LOAD STARTING players Setting
     Public Sub LoadSettings()
 
-        If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Blizzard Entertainment\StarCraft II", "Ladder", Nothing) = Nothing Or _
-            My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Blizzard Entertainment\StarCraft II", "Ladder", Nothing) = "Guest" Then
-            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Blizzard Entertainment\StarCraft II", "Ladder", InputBox("Your game is not yet registered with our ladder." & vbCrLf & "Please type your username.", "Registering to Ladder", ""))
-            If My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Blizzard Entertainment\StarCraft II", "Ladder", Nothing) = Nothing Then
-                My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Blizzard Entertainment\StarCraft II", "Ladder", "Guest")
+        If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\Blizzard Entertainment\StarCraft II", "Ladder", Nothing) = Nothing Or _
+            My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\Blizzard Entertainment\StarCraft II", "Ladder", Nothing) = "Guest" Then
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\Blizzard Entertainment\StarCraft II", "Ladder", InputBox("Your game is not yet registered with our ladder." & vbCrLf & "Please type your username.", "Registering to Ladder", ""))
+            If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\Blizzard Entertainment\StarCraft II", "Ladder", Nothing) = Nothing Then
+                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\Blizzard Entertainment\StarCraft II", "Ladder", "Guest")
             End If
         End If
 
         '*.ini 'settings.ini'
-        Main.txt_welcome.Text &= My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Blizzard Entertainment\StarCraft II", "Ladder", Nothing)
+        Main.txt_welcome.Text &= My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\Blizzard Entertainment\StarCraft II", "Ladder", Nothing)
         Main.chk_internet.Checked = ConfigIni.GetInteger("Options", "internet", True)
 
         'check internet here

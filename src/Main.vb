@@ -153,7 +153,7 @@ Public Class Main
         '====Sending MAC address to server====
         Try
             Dim webClient As New System.Net.WebClient
-            webClient.DownloadString(Web_URL & "ladder/?inject=ladders&name=" & My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Blizzard Entertainment\StarCraft II", "Ladder", Nothing) & "&maps=" & txtbox_mapname.Text & "&race=" & ComboBox6.Text & "&diff=" & cmb_diff.Text & "&mac=" & mac)
+            webClient.DownloadString(Web_URL & "ladder/?inject=ladders&name=" & My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\Blizzard Entertainment\StarCraft II", "Ladder", Nothing) & "&maps=" & txtbox_mapname.Text & "&race=" & ComboBox6.Text & "&diff=" & cmb_diff.Text & "&mac=" & mac)
         Catch ex As Exception
 
         End Try
@@ -362,7 +362,7 @@ Public Class Main
 
     Public Sub btn_restore_Click() Handles btn_restore.Click
         CopyFile(Nothing, "Base.SC2Data", mods_folder)
-        My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Blizzard Entertainment\StarCraft II", "Ladder", "")
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\Blizzard Entertainment\StarCraft II", "Ladder", "")
         MsgBox("All original files restored !")
         Me.Close()
     End Sub

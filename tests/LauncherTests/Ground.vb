@@ -13,6 +13,8 @@ Public MustInherit Class Ground
     'The stand-in servers of stubs/servers, and the folder they keep their files in
     Public Shared ReadOnly Served As String = Root & "servers/"
     Public Shared ReadOnly ServerSettings As String = File.ReadAllText(Bin & "servers.ini")
+    'The user's own key, which keeps the ladder name
+    Public Const UserKey As String = "HKEY_CURRENT_USER\SOFTWARE\Blizzard Entertainment\StarCraft II"
     Public Const Offline As String = "[Options]" & vbCrLf & "Internet=0" & vbCrLf
 
     'What the modal boxes said, in turn
@@ -40,10 +42,10 @@ Public MustInherit Class Ground
 
     Protected Property Ladder As String
         Get
-            Return Microsoft.Win32.Registry.GetValue(GameInstall.GameKey, "Ladder", Nothing)
+            Return Microsoft.Win32.Registry.GetValue(UserKey, "Ladder", Nothing)
         End Get
         Set(ByVal value As String)
-            Microsoft.Win32.Registry.SetValue(GameInstall.GameKey, "Ladder", If(value, ""))
+            Microsoft.Win32.Registry.SetValue(UserKey, "Ladder", If(value, ""))
         End Set
     End Property
 
