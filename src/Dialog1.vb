@@ -37,7 +37,7 @@ Public Class Dialog1
 
     Private Function MapServer(ByVal file As String, ByVal method As String) As WebResponse
         Dim reQuest As FtpWebRequest = WebRequest.Create(FTP_IP & "maps/" & file)
-        reQuest.Credentials = New NetworkCredential("ftp_user", "<FTP_PASSWORD>")
+        reQuest.Credentials = New NetworkCredential(FTP_User, FTP_Password)
         reQuest.Method = method
         Return reQuest.GetResponse()
     End Function

@@ -14,6 +14,8 @@ Imports MpqLib
         Public Server_IP As String = ConfigIni.GetString("Server", "Server_IP", "209.85.227.99")
         Public FTP_IP As String = ConfigIni.GetString("Server", "FTP_IP", "ftp://ftp.mapshare.example/www/")
         Public Web_URL As String = ConfigIni.GetString("Server", "Web_URL", "http://hub.example/")
+        Public FTP_User As String = ConfigIni.GetString("Server", "FTP_User", "ftp_user")
+        Public FTP_Password As String = ConfigIni.GetString("Server", "FTP_Password", "<FTP_PASSWORD>")
 
         'Param(s) to use -nobink -novoice ... and their withdrawal
         Public args As String = " --"
@@ -30,7 +32,7 @@ Imports MpqLib
 
             If MsgBox("Upload map" & vbCrLf & "Map file size: " & bytes.Length & " bytes" & vbCrLf & "The application will stop responding while uploading, please wait. Do you wish to upload your map?.", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then 'Length = file length
                 Dim reQuest As FtpWebRequest = Net.WebRequest.Create(FTP_IP & http_folder & "/" & file)
-                reQuest.Credentials = New Net.NetworkCredential("ftp_user", "<FTP_PASSWORD>")
+                reQuest.Credentials = New Net.NetworkCredential(FTP_User, FTP_Password)
                 reQuest.Method = Net.WebRequestMethods.Ftp.UploadFile
                 Dim targetStream As Stream = reQuest.GetRequestStream()
                 targetStream.Write(bytes, 0, bytes.Length)
