@@ -147,18 +147,23 @@ Module FileIO
     Public Sub MPQRead(ByVal file As String, ByVal import As String, ByVal export As String)
         Dim mpqArchive As New MpqLib.Mpq.CArchive(file)
 
-        If mpqArchive.FileExists(import) Then
-            mpqArchive.ExportFile(import, export)
-        End If
-
-        mpqArchive.Close()
+        Try
+            If mpqArchive.FileExists(import) Then
+                mpqArchive.ExportFile(import, export)
+            End If
+        Finally
+            mpqArchive.Close()
+        End Try
     End Sub
 
     Public Sub MPQWrite(ByVal map As String, ByVal file As String, ByVal import As String)
         Dim mpqArchive As New MpqLib.Mpq.CArchive(map)
 
-        mpqArchive.ImportFile(file, import)
-        mpqArchive.Close()
+        Try
+            mpqArchive.ImportFile(file, import)
+        Finally
+            mpqArchive.Close()
+        End Try
     End Sub
 
 End Module

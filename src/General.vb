@@ -34,10 +34,11 @@ Imports MpqLib
                 Dim reQuest As FtpWebRequest = Net.WebRequest.Create(FTP_IP & http_folder & "/" & file)
                 reQuest.Credentials = New Net.NetworkCredential(FTP_User, FTP_Password)
                 reQuest.Method = Net.WebRequestMethods.Ftp.UploadFile
-                Dim targetStream As Stream = reQuest.GetRequestStream()
-                targetStream.Write(bytes, 0, bytes.Length)
-                targetStream.Close()
-                targetStream.Dispose()
+                Using targetStream As Stream = reQuest.GetRequestStream()
+                    targetStream.Write(bytes, 0, bytes.Length)
+                    targetStream.Close()
+                    targetStream.Dispose()
+                End Using
                 MsgBox("Map has been uploaded.")
             End If
 
@@ -106,7 +107,7 @@ Imports MpqLib
                 Case "Brown"
                     MyColor = 12
                 Case "Random"
-                    MyColor = rnd.Next(0, 12)
+                    MyColor = rnd.Next(0, 13)
             End Select
         End Function
 

@@ -143,7 +143,7 @@ Public Class Main
         MPQWrite(maps_folder & "\" & cmb_maps.Text, "MapInfo", "Cache\MapInfo")
 
         '====Write minimap to avoid lazylaunch removing it.===
-        System.IO.File.Copy("Cache\loading.dds", "Cache\" & minimap_name)
+        System.IO.File.Copy("Cache\loading.dds", "Cache\" & minimap_name, True)
         MPQWrite(maps_folder & "\" & cmb_maps.Text, "Assets\Textures\" & minimap_name, "Cache\" & minimap_name)
         System.IO.File.Delete(IO.Path.Combine("Cache", minimap_name))
 
@@ -216,6 +216,7 @@ Public Class Main
                 If internet Then
                     progressbar_pop.Visible = True
                     stars.Visible = True
+                    HTML = Nothing
                     Try
                         Dim webClient As New System.Net.WebClient
                         HTML = webClient.DownloadString(Web_URL & "launcher/?action=get&maps=" & txtbox_mapname.Text & "&note=0")
@@ -265,6 +266,7 @@ Public Class Main
                 fs.Close()
 
                 'Find cursor
+                next_cursor = 0
                 For i = 0 To Math.Min(128, bytes.Length - 4)
                     If (ChrW(bytes(i)) = "." AndAlso ChrW(bytes(i + 1)) = "d" AndAlso ChrW(bytes(i + 2)) = "d" AndAlso ChrW(bytes(i + 3)) = "s") Then
                         next_cursor = i + 4
@@ -459,7 +461,7 @@ Public Class Main
             HTML = webClient.DownloadString(Web_URL & "launcher/?action=insert&maps=" & txtbox_mapname.Text & "&note=" & sender.name)
             MsgBox("Your vote has been counted.")
         Catch ex As Exception
-
+            MsgBox("Host unreachable, your vote has not been counted.")
         End Try
     End Sub
     Private Sub MouseHoverStars(sender As Object, e As System.EventArgs) Handles img_star_10.MouseMove, img_star_20.MouseMove, img_star_30.MouseMove, img_star_40.MouseMove, img_star_50.MouseMove

@@ -65,7 +65,7 @@ Public Class MapTests
         Assert.Equal({4, 3, 12, "Terr"}, Record(players, 2).Take(4))
         Assert.InRange(CInt(Record(players, 2)(4)), 1, 5)
         Assert.Equal({5, 4}, Record(players, 3).Take(2))
-        Assert.InRange(CInt(Record(players, 3)(2)), 0, 11)
+        Assert.InRange(CInt(Record(players, 3)(2)), 0, 12)
         Assert.Equal("Rand", Record(players, 3)(3))
         Assert.False(launcher.Visible)
         Assert.Empty(Said)
