@@ -188,18 +188,14 @@ Public Class Main
             MPQRead(maps_folder & "\" & cmb_maps.Text, "Minimap.tga", "Cache\Minimap.tga")
             If FileExists("Cache\Minimap.tga") Then
                 Dim outputfile As String = IO.Path.Combine("Cache", "Minimap.jpg")
-                Dim img As System.Drawing.Image = Nothing
-                Dim file_upload As New OpenFileDialog
                 PicView.Image.Dispose()
-                Dim strFileName As String = file_upload.FileName
                 Magick.Init()
                 Dim image_magick As New MagickNet.Image("Cache\Minimap.tga")
                 If IO.File.Exists(outputfile) Then IO.File.Delete(outputfile)
                 image_magick.Write(outputfile)
                 Magick.Term()
                 File.Delete(IO.Path.Combine("Cache", "Minimap.tga"))
-                img = System.Drawing.Image.FromFile(outputfile)
-                PicView.Image = img
+                PicView.Image = System.Drawing.Image.FromFile(outputfile)
             Else
                 PicView.Image.Dispose()
                 PicView.Image = My.Resources.MAPS_download
@@ -207,12 +203,12 @@ Public Class Main
 
             MPQRead(maps_folder & "\" & cmb_maps.Text, cmb_force.Text & ".SC2Data\LocalizedData\GameStrings.txt", "Cache\GameStrings.txt")
             If FileExists("Cache\GameStrings.txt") Then
-                Dim string2 As String = My.Computer.FileSystem.ReadAllText("Cache\GameStrings.txt")
+                Dim gameStrings As String = My.Computer.FileSystem.ReadAllText("Cache\GameStrings.txt")
                 If File.Exists(IO.Path.Combine("Cache", "GameStrings.txt")) Then
                     File.Delete(IO.Path.Combine("Cache", "GameStrings.txt"))
                 End If
 
-                txtbox_mapname.Text = Between(string2, "DocInfo/Name=", vbCrLf, False)
+                txtbox_mapname.Text = Between(gameStrings, "DocInfo/Name=", vbCrLf, False)
                 If internet Then
                     progressbar_pop.Visible = True
                     stars.Visible = True
@@ -231,15 +227,15 @@ Public Class Main
                         progressbar_pop.Value = CInt(HTML)
                     End If
                 End If
-                txtbox_authorsname.Text = Between(string2, "DocInfo/Author=", vbCrLf, False)
+                txtbox_authorsname.Text = Between(gameStrings, "DocInfo/Author=", vbCrLf, False)
                 If txtbox_authorsname.Text = "Blizzard Entertainment" Then
                     img_blizzard_ico.Visible = True
                 Else
                     img_nonblizz_ico.Visible = True
                 End If
 
-                label_mapdesc.Text = Between(string2, "DocInfo/DescLong=", vbCrLf, False)
-                txtbox_quickdesc.Text = Between(string2, "DocInfo/DescShort=", vbCrLf, False)
+                label_mapdesc.Text = Between(gameStrings, "DocInfo/DescLong=", vbCrLf, False)
+                txtbox_quickdesc.Text = Between(gameStrings, "DocInfo/DescShort=", vbCrLf, False)
             Else
                 PicView.Image.Dispose()
                 PicView.Image = My.Resources.MAPS_missing
