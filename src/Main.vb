@@ -120,13 +120,13 @@ Public Class Main
             MyRace(race)
             bytes(next_cursor + 1) = i
             bytes(next_cursor + 2) = MyType(playerType)
-            bytes(next_cursor + 3) = (0)
-            bytes(next_cursor + 4) = (0)
-            bytes(next_cursor + 5) = (0)
+            bytes(next_cursor + 3) = 0
+            bytes(next_cursor + 4) = 0
+            bytes(next_cursor + 5) = 0
             bytes(next_cursor + 6) = MyColor(playerColor)
-            bytes(next_cursor + 7) = (0)
-            bytes(next_cursor + 8) = (0)
-            bytes(next_cursor + 9) = (0)
+            bytes(next_cursor + 7) = 0
+            bytes(next_cursor + 8) = 0
+            bytes(next_cursor + 9) = 0
             bytes(next_cursor + 10) = RaceArray(0)
             bytes(next_cursor + 11) = RaceArray(1)
             bytes(next_cursor + 12) = RaceArray(2)
