@@ -148,7 +148,7 @@ Public Class Main
         System.IO.File.Delete(IO.Path.Combine("Cache", minimap_name))
 
         '====Launching SC2====
-        Shell(Chr(34) & App_Path() & "lazylaunch2.exe" & Chr(34) & " " & Chr(34) & maps_folder & cmb_maps.Text & Chr(34) & args, AppWinStyle.MinimizedFocus)
+        Shell(SEP_CHAR & App_Path() & "lazylaunch2.exe" & SEP_CHAR & " " & SEP_CHAR & maps_folder & cmb_maps.Text & SEP_CHAR & args, AppWinStyle.MinimizedFocus)
 
         '====Sending MAC address to server====
         Try
@@ -445,7 +445,7 @@ Public Class Main
         OpenFileDialog1.AddExtension = True
         OpenFileDialog1.ShowDialog()
         If Len(OpenFileDialog1.FileName) > Nothing Then
-            Shell(Chr(34) & App_Path() & "lazylaunch2.exe" & Chr(34) & " -r " & Chr(34) & OpenFileDialog1.FileName & Chr(34) & args, AppWinStyle.MinimizedFocus)
+            Shell(SEP_CHAR & App_Path() & "lazylaunch2.exe" & SEP_CHAR & " -r " & SEP_CHAR & OpenFileDialog1.FileName & SEP_CHAR & args, AppWinStyle.MinimizedFocus)
         End If
     End Sub
 #End Region
