@@ -3,7 +3,7 @@ Imports ImageMagick
 Imports MpqLib
 
 Module FileIO
-    'Arrays
+    'Folders
     Public main_folder, maps_folder, ai_folder, version_folder, mods_folder, mods_folder_m As String
 
     'File List : high risk warning
@@ -15,7 +15,6 @@ Module FileIO
         Dim versions() As DirectoryInfo = Nothing 'only directories
         Dim directory As DirectoryInfo = Nothing
         Dim file As FileInfo = Nothing
-        Dim folders As String = Nothing
         Dim dir As New DirectoryInfo(folder)
 
         'taking care of retrieving correct folder/file
@@ -64,9 +63,7 @@ Module FileIO
 
     Public Sub CopyFile(ByVal file As String, ByVal base_file As String, ByVal folder As String)
         'folder name base, CHANGE DATE MODIFIER BEFORE SAVING AS PROMPTING GAME CONSTANTLY UPDATES THE VERSION MODIFIER.
-        Dim y As New Object
-        y = CreateObject("Scripting.FileSystemObject")
-        y.CopyFile(ai_folder & "\" & file & "\" & base_file, folder & "\Base.SC2Data", True) ' defined by AI, Map and their respective folders, Base.SC2Data from version base folder
+        CreateObject("Scripting.FileSystemObject").CopyFile(ai_folder & "\" & file & "\" & base_file, folder & "\Base.SC2Data", True) ' defined by AI, Map and their respective folders, Base.SC2Data from version base folder
     End Sub
 
     '------------------------------Important shit I might actually stuff up------------------------------
