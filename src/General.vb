@@ -36,8 +36,6 @@ Imports MpqLib
                 reQuest.Method = Net.WebRequestMethods.Ftp.UploadFile
                 Using targetStream As Stream = reQuest.GetRequestStream()
                     targetStream.Write(bytes, 0, bytes.Length)
-                    targetStream.Close()
-                    targetStream.Dispose()
                 End Using
                 MsgBox("Map has been uploaded.")
             End If
