@@ -186,11 +186,11 @@ Imports MpqLib
         'Function, sub to 'test if there is a current instance of the application first and foremost.
         Public Sub CheckInstanceOfApp()
 
-            Dim assembly1 As String = System.Diagnostics.Process.GetCurrentProcess().MainModule.ModuleName 'Use MainModule.ModuleName to get app name 
-            Dim currentProcName As String = System.IO.Path.GetFileNameWithoutExtension(assembly1)
-            Dim pArry() As Process = Process.GetProcessesByName(currentProcName)
+            Dim moduleName As String = System.Diagnostics.Process.GetCurrentProcess().MainModule.ModuleName 'Use MainModule.ModuleName to get app name 
+            Dim currentProcName As String = System.IO.Path.GetFileNameWithoutExtension(moduleName)
+            Dim processes() As Process = Process.GetProcessesByName(currentProcName)
 
-            If pArry.Length > 1 Then 'Send an Array of Processes that can be in this instance.
+            If processes.Length > 1 Then 'Send an Array of Processes that can be in this instance.
                 MessageBox.Show("There is an instance of this application already running.")
                 End 'Your forced to Close.
             End If
