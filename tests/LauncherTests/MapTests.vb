@@ -1,4 +1,4 @@
-'Jobs 5, 6, 7, 8, 9 and 14: map details, Play enabled, Play, Restore, replays and the player setup.
+'Map details, Play enabled, Play, Restore, replays and the player setup.
 Public Class MapTests
     Inherits Ground
 

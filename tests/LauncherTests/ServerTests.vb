@@ -1,5 +1,4 @@
-'Jobs 4, 7 (its ladder report), 10, 11 and 12, with the stand-in servers: the internet check, rating and
-'votes, upload, download.
+'With the stand-in servers: the internet check, rating and votes, upload, download and Play's ladder report.
 Public Class ServerTests
     Inherits Ground
 

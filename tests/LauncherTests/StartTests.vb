@@ -1,4 +1,4 @@
-'Jobs 1, 2, 3, 13, 15 and 16: the start, the ladder name, the options kept, the folders chosen, About, the portal link.
+'The start, the ladder name, the options kept, the folders chosen, About, the portal link.
 Public Class StartTests
     Inherits Ground
 
