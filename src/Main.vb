@@ -621,10 +621,11 @@ Public Class Main
 #End Region
 
     Private Sub txt_welcome_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles txt_welcome.LinkClicked
+        Dim portal As String = "http://portal.example/?mac=" & mac
         Try
-            System.Diagnostics.Process.Start("http://portal.example/?mac=" & mac)
+            System.Diagnostics.Process.Start(portal)
         Catch ex As System.ComponentModel.Win32Exception
-            System.Diagnostics.Process.Start("xdg-open", "http://portal.example/?mac=" & mac)
+            System.Diagnostics.Process.Start("xdg-open", portal)
         End Try
     End Sub
 End Class
