@@ -112,6 +112,7 @@ Module FileIO
             If ConfigIni.GetInteger("LastUsed", "AI", 0) < Main.cmb_diff.Items.Count Then
                 .cmb_diff.SelectedIndex = ConfigIni.GetInteger("LastUsed", "AI", 0)
             End If
+            .cmb_maps_SelectedIndexChanged()
         End With
     End Sub
 

@@ -170,7 +170,7 @@ Public Class Main
             btn_Play.Enabled = False
             btn_restore.Enabled = False
         End If
-        If cmb_maps.SelectedIndex = 0 Then
+        If cmb_maps.SelectedIndex <= 0 Then
             btn_upload.Enabled = False
         ElseIf internet Then
             btn_upload.Enabled = True
@@ -382,6 +382,7 @@ Public Class Main
             cmb_maps.Text = Nothing
             FileList(maps_folder, cmb_maps, "GetFiles")
         End If
+        cmb_maps_SelectedIndexChanged()
     End Sub
 
     Public Sub AILoad()
@@ -397,6 +398,7 @@ Public Class Main
             cmb_diff.Text = Nothing
             FileList(ai_folder, cmb_diff, "GetDirectories")
         End If
+        cmb_maps_SelectedIndexChanged()
     End Sub
 
     Public Sub VersionsLoad()

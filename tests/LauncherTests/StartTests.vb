@@ -66,6 +66,11 @@ Public Class StartTests
         launcher = Open()
         Assert.Equal({True, False, False, True, False, True, False}, {launcher.chk_alttab.Checked, launcher.chk_confine.Checked, launcher.chk_debug.Checked, launcher.chk_fps.Checked, launcher.chk_texture.Checked, launcher.chk_window.Checked, launcher.chk_internet.Checked})
         Assert.Equal({"frFR", version, "Sunken Isles.s2ma", "Hard"}, {launcher.cmb_force.Text, launcher.cmb_version.Text, launcher.cmb_maps.Text, launcher.cmb_diff.Text})
+        launcher.chk_internet.Checked = True
+        launcher.cmb_maps.SelectedIndex = -1
+        launcher.Close()
+
+        Assert.False(Open().btn_upload.Enabled)
     End Sub
 
     <Fact>
@@ -77,15 +82,22 @@ Public Class StartTests
         Directory.CreateDirectory(ai & "/Brutal")
         File.WriteAllText(ai & "/Brutal/Base.SC2Data", "AI Brutal")
         Dim launcher As Main = Open()
+        launcher.chk_internet.Checked = True
+        launcher.cmb_maps.SelectedItem = "Four Winds.s2ma"
+        launcher.cmb_diff.SelectedItem = "Hard"
 
         launcher.FolderBrowserDialog1.SelectedPath = maps
         Answer("OK")
         Click(launcher.btn_selectmaps)
         Assert.Equal({"Download map from Server", "Far Shore.s2ma"}, Listed(launcher.cmb_maps))
+        Assert.Equal({False, False, False}, {launcher.btn_Play.Enabled, launcher.btn_restore.Enabled, launcher.btn_upload.Enabled})
+        launcher.cmb_maps.SelectedItem = "Far Shore.s2ma"
+        Assert.Equal({True, True, True}, {launcher.btn_Play.Enabled, launcher.btn_restore.Enabled, launcher.btn_upload.Enabled})
         launcher.FolderBrowserDialog1.SelectedPath = ai
         Answer("OK")
         Click(launcher.btn_selectai)
         Assert.Equal({"Brutal"}, Listed(launcher.cmb_diff))
+        Assert.Equal({False, False}, {launcher.btn_Play.Enabled, launcher.btn_restore.Enabled})
         launcher.Close()
 
         launcher = Open()
