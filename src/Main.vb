@@ -532,7 +532,7 @@ Public Class Main
 
     Private Sub chk_internet_CheckedChanged(sender As Object, e As EventArgs) Handles chk_internet.CheckedChanged
         internet = chk_internet.Checked
-        btn_upload.Enabled = internet
+        btn_upload.Enabled = internet AndAlso cmb_maps.SelectedIndex > 0
     End Sub
 #End Region
 

@@ -61,7 +61,13 @@ Public Class ServerTests
     <Fact>
     Public Sub UploadSendsTheMapOnlyAfterYes()
         Dim launcher As Main = Open()
-        launcher.cmb_maps.SelectedItem = "Four Winds.s2ma"
+        'Internet off and on: Upload only with a map chosen, not with nothing or the Download entry
+        For Each entry As Integer In {-1, 0, launcher.cmb_maps.Items.IndexOf("Four Winds.s2ma")}
+            launcher.cmb_maps.SelectedIndex = entry
+            launcher.chk_internet.Checked = False
+            launcher.chk_internet.Checked = True
+            Assert.Equal(entry > 0, launcher.btn_upload.Enabled)
+        Next
         Answer("No")
         Click(launcher.btn_upload)
         Assert.Empty(Directory.GetFiles(ServerMaps))
