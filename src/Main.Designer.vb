@@ -434,8 +434,8 @@ Partial Class Main
         Me.panel_color.BackColor = System.Drawing.Color.Transparent
         Me.panel_color.Controls.Add(Me.ComboBox11)
         Me.panel_color.Controls.Add(Me.ComboBox10)
-        Me.panel_color.Controls.Add(Me.ComboBox9)
         Me.panel_color.Controls.Add(Me.ComboBox8)
+        Me.panel_color.Controls.Add(Me.ComboBox9)
         Me.panel_color.Controls.Add(Me.ComboBox7)
         Me.panel_color.Controls.Add(Me.ComboBox12)
         Me.panel_color.Location = New System.Drawing.Point(701, 332)
@@ -832,8 +832,8 @@ Partial Class Main
         Me.panel_carre_color.BackColor = System.Drawing.Color.Transparent
         Me.panel_carre_color.Controls.Add(Me.PictureBox11)
         Me.panel_carre_color.Controls.Add(Me.PictureBox10)
-        Me.panel_carre_color.Controls.Add(Me.PictureBox12)
         Me.panel_carre_color.Controls.Add(Me.PictureBox9)
+        Me.panel_carre_color.Controls.Add(Me.PictureBox12)
         Me.panel_carre_color.Controls.Add(Me.PictureBox7)
         Me.panel_carre_color.Controls.Add(Me.PictureBox8)
         Me.panel_carre_color.Location = New System.Drawing.Point(667, 332)

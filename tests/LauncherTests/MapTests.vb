@@ -130,9 +130,11 @@ Public Class MapTests
         Assert.Equal({"Start location conflict with slot: Slot: 1 !"}, Said)
     End Sub
 
+    'Chooses in each row's box, the rows taken top down as they stand on the screen
     Private Shared Sub Choose(ByVal panel As Panel, ByVal ParamArray choices() As String)
+        Dim rows() As ComboBox = panel.Controls.Cast(Of ComboBox)().OrderBy(Function(box) box.Top).ToArray()
         For row As Integer = 0 To choices.Length - 1
-            DirectCast(panel.Controls(row), ComboBox).SelectedItem = choices(row)
+            rows(row).SelectedItem = choices(row)
         Next
     End Sub
 
